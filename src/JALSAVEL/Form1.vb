@@ -92,7 +92,7 @@ Public Class Form1
     ''' thread until the server answers.
     ''' </summary>
     Dim web1 As Net.WebClient = New Net.WebClient()
-    Public BaseUrl As String = "https://usage-db.example/"
+    Public BaseUrl As String = My.Settings.UsageDbUrl
     ''' <summary>
     ''' Only index 1 is used: the product picked in PictureBox110_Click, which becomes the parent of
     ''' the new parts in PictureBox111_Click.
@@ -127,7 +127,7 @@ Public Class Form1
         ' Closes the form, then marks the user's status as "Off" on the usage server.
         Me.Close()
         ' End satus OFF
-        web1.UploadString("https://usage-db.example/Users/" & Environment.UserName & "/Status.json", "PUT", navodnici & "Off" & navodnici)
+        web1.UploadString(BaseUrl & "Users/" & Environment.UserName & "/Status.json", "PUT", navodnici & "Off" & navodnici)
     End Sub
     ''' <summary>
     ''' Each picture button swaps to a hover image on enter and restores its idle image on leave.
@@ -407,22 +407,22 @@ Public Class Form1
         ' Increments one named usage counter twice, first under the current Windows user and then
         ' in the global totals. Each counter is read, incremented and written back with PUT.
         Dim rigattt As String, contusage As Object, NuovoValoremio As Integer, NuovoValoremioFirebase As String
-        rigattt = web1.DownloadString("https://usage-db.example/Users/" & Environment.UserName & "/Usage.json")
+        rigattt = web1.DownloadString(BaseUrl & "Users/" & Environment.UserName & "/Usage.json")
         contusage = selezionaToken(rigattt, ink_var)
         ' The token is a string, so late binding turns "12" + 1 into 13. The result is written
         ' back wrapped in quotes, so selezionaToken can read it on the next call.
         NuovoValoremio = contusage + 1
         NuovoValoremioFirebase = NuovoValoremio
-        web1.UploadString("https://usage-db.example/Users/" & Environment.UserName & "/Usage/" & ink_var & ".json", "PUT", navodnici & NuovoValoremioFirebase & navodnici)
+        web1.UploadString(BaseUrl & "Users/" & Environment.UserName & "/Usage/" & ink_var & ".json", "PUT", navodnici & NuovoValoremioFirebase & navodnici)
 
 
         ' Same read, increment and write cycle for the shared totals node.
         Dim rigattt2 As String, contusage2 As Object, NuovoValoremio2 As Integer, NuovoValoremioFirebase2 As String
-        rigattt2 = web1.DownloadString("https://usage-db.example/Main_Info/Usage.json")
+        rigattt2 = web1.DownloadString(BaseUrl & "Main_Info/Usage.json")
         contusage2 = selezionaToken(rigattt2, ink_var)
         NuovoValoremio2 = contusage2 + 1
         NuovoValoremioFirebase2 = NuovoValoremio2
-        web1.UploadString("https://usage-db.example/Main_Info/Usage/" & ink_var & ".json", "PUT", navodnici & NuovoValoremioFirebase2 & navodnici)
+        web1.UploadString(BaseUrl & "Main_Info/Usage/" & ink_var & ".json", "PUT", navodnici & NuovoValoremioFirebase2 & navodnici)
     End Sub
 
     '***************************************************************************
@@ -1128,7 +1128,7 @@ Public Class Form1
     ''' Marks the user's status on the usage server at startup; closing the form sets it to "Off".
     ''' </summary>
     Private Sub Form1_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        web1.UploadString("https://usage-db.example/Users/" & Environment.UserName & "/Status.json", "PUT", navodnici & "Onn" & navodnici)
+        web1.UploadString(BaseUrl & "Users/" & Environment.UserName & "/Status.json", "PUT", navodnici & "Onn" & navodnici)
 
     End Sub
 End Class

@@ -27,7 +27,7 @@ Public Class Login_Form
         TextBox1.Text = My.Settings.username
         TextBox2.Text = My.Settings.password
         'Global PART
-        If "3105" <> selezionaToken(web1.DownloadString("https://licensing.example/Main_Info.json"), "MakeParts") Then
+        If "3105" <> selezionaToken(web1.DownloadString(My.Settings.LicenceServerUrl & "Main_Info.json"), "MakeParts") Then
             MsgBox("Incorrect Global Pass; Contact SUPPORT.")
             Me.Close()
         End If
@@ -39,22 +39,22 @@ Public Class Login_Form
         My.Settings.Save()
         Dim today As Date = Today
         Dim userVal As String = TextBox1.Text.Replace(".", "") & "MK"
-        Dim list_download As Object = web1.DownloadString("https://licensing.example/UsersBuy/.json")
+        Dim list_download As Object = web1.DownloadString(My.Settings.LicenceServerUrl & "UsersBuy/.json")
         Dim counter_user As Integer = Regex.Matches(list_download, "\b" & userVal & "\b").Count
         If (counter_user > 0) Then
-            Dim endDate As String = selezionaToken(web1.DownloadString("https://licensing.example/UsersBuy/" & userVal & ".json"), "EndDate")
-            Dim startDate As String = selezionaToken(web1.DownloadString("https://licensing.example/UsersBuy/" & userVal & ".json"), "StartDate")
+            Dim endDate As String = selezionaToken(web1.DownloadString(My.Settings.LicenceServerUrl & "UsersBuy/" & userVal & ".json"), "EndDate")
+            Dim startDate As String = selezionaToken(web1.DownloadString(My.Settings.LicenceServerUrl & "UsersBuy/" & userVal & ".json"), "StartDate")
             If (today = endDate) Then
-                web1.UploadString("https://licensing.example/UsersBuy/" & userVal & "/Status.json", "PUT", navodnici & "Off" & navodnici)
+                web1.UploadString(My.Settings.LicenceServerUrl & "UsersBuy/" & userVal & "/Status.json", "PUT", navodnici & "Off" & navodnici)
                 MsgBox("TrialPeriod Expired, contact support@vendor.example and buy this macro")
                 Me.Close()
                 Exit Sub
-            ElseIf ("Off" = selezionaToken(web1.DownloadString("https://licensing.example/UsersBuy/" & userVal & ".json"), "Status")) Then
+            ElseIf ("Off" = selezionaToken(web1.DownloadString(My.Settings.LicenceServerUrl & "UsersBuy/" & userVal & ".json"), "Status")) Then
                 MsgBox("TrialPeriod Expired, contact support@vendor.example and buy this macro")
                 Me.Close()
                 Exit Sub
             End If
-            If (TextBox2.Text = selezionaToken(web1.DownloadString("https://licensing.example/UsersBuy/" & userVal & ".json"), "UserPass")) Then
+            If (TextBox2.Text = selezionaToken(web1.DownloadString(My.Settings.LicenceServerUrl & "UsersBuy/" & userVal & ".json"), "UserPass")) Then
                 Me.Hide()
                 Form1.Show()
             Else
@@ -86,22 +86,22 @@ Public Class Login_Form
             My.Settings.Save()
             Dim today As Date = Today
             Dim userVal As String = TextBox1.Text.Replace(".", "") & "MK"
-            Dim list_download As String = web1.DownloadString("https://licensing.example/UsersBuy/.json")
+            Dim list_download As String = web1.DownloadString(My.Settings.LicenceServerUrl & "UsersBuy/.json")
             Dim counter_user As Integer = Regex.Matches(list_download, "\b" & userVal & "\b").Count
             If (counter_user > 0) Then
-                Dim endDate As String = selezionaToken(web1.DownloadString("https://licensing.example/UsersBuy/" & userVal & ".json"), "EndDate")
-                Dim startDate As String = selezionaToken(web1.DownloadString("https://licensing.example/UsersBuy/" & userVal & ".json"), "StartDate")
+                Dim endDate As String = selezionaToken(web1.DownloadString(My.Settings.LicenceServerUrl & "UsersBuy/" & userVal & ".json"), "EndDate")
+                Dim startDate As String = selezionaToken(web1.DownloadString(My.Settings.LicenceServerUrl & "UsersBuy/" & userVal & ".json"), "StartDate")
                 If (today = endDate) Then
-                    web1.UploadString("https://licensing.example/UsersBuy/" & userVal & "/Status.json", "PUT", navodnici & "Off" & navodnici)
+                    web1.UploadString(My.Settings.LicenceServerUrl & "UsersBuy/" & userVal & "/Status.json", "PUT", navodnici & "Off" & navodnici)
                     MsgBox("TrialPeriod Expired, contact support@vendor.example and buy this macro")
                     Me.Close()
                     Exit Sub
-                ElseIf ("Off" = selezionaToken(web1.DownloadString("https://licensing.example/UsersBuy/" & userVal & ".json"), "Status")) Then
+                ElseIf ("Off" = selezionaToken(web1.DownloadString(My.Settings.LicenceServerUrl & "UsersBuy/" & userVal & ".json"), "Status")) Then
                     MsgBox("TrialPeriod Expired, contact support@vendor.example and buy this macro")
                     Me.Close()
                     Exit Sub
                 End If
-                If (TextBox2.Text = selezionaToken(web1.DownloadString("https://licensing.example/UsersBuy/" & userVal & ".json"), "UserPass")) Then
+                If (TextBox2.Text = selezionaToken(web1.DownloadString(My.Settings.LicenceServerUrl & "UsersBuy/" & userVal & ".json"), "UserPass")) Then
                     Me.Hide()
                     Form1.Show()
                 Else
@@ -122,7 +122,7 @@ Public Class Login_Form
         Dim length_pass As Integer = TextBox5.Text.Length
         Dim length_pass_conf As Integer = TextBox6.Text.Length
         Dim userVal As String = TextBox3.Text.Replace(".", "") & "MK"
-        Dim list_download As String = web1.DownloadString("https://licensing.example/UsersBuy/.json")
+        Dim list_download As String = web1.DownloadString(My.Settings.LicenceServerUrl & "UsersBuy/.json")
         Dim counter_user As Integer = Regex.Matches(list_download, "\b" & userVal & "\b").Count
         If (counter_user > 0) Then
             MsgBox("User with this mail already registred")
@@ -133,15 +133,15 @@ Public Class Login_Form
                         If (TextBox5.Text <> TextBox6.Text) Then
                             MsgBox("No password match")
                         Else
-                            web1.UploadString("https://licensing.example/UsersBuy/" & userVal & "/UserName.json", "PUT", navodnici & TextBox4.Text & navodnici)
-                            web1.UploadString("https://licensing.example/UsersBuy/" & userVal & "/UserPass.json", "PUT", navodnici & TextBox5.Text & navodnici)
-                            web1.UploadString("https://licensing.example/UsersBuy/" & userVal & "/StartDate.json", "PUT", navodnici & today & navodnici)
-                            web1.UploadString("https://licensing.example/UsersBuy/" & userVal & "/EndDate.json", "PUT", navodnici & tomorrow & navodnici)
-                            web1.UploadString("https://licensing.example/UsersBuy/" & userVal & "/Status.json", "PUT", navodnici & "Off" & navodnici)
+                            web1.UploadString(My.Settings.LicenceServerUrl & "UsersBuy/" & userVal & "/UserName.json", "PUT", navodnici & TextBox4.Text & navodnici)
+                            web1.UploadString(My.Settings.LicenceServerUrl & "UsersBuy/" & userVal & "/UserPass.json", "PUT", navodnici & TextBox5.Text & navodnici)
+                            web1.UploadString(My.Settings.LicenceServerUrl & "UsersBuy/" & userVal & "/StartDate.json", "PUT", navodnici & today & navodnici)
+                            web1.UploadString(My.Settings.LicenceServerUrl & "UsersBuy/" & userVal & "/EndDate.json", "PUT", navodnici & tomorrow & navodnici)
+                            web1.UploadString(My.Settings.LicenceServerUrl & "UsersBuy/" & userVal & "/Status.json", "PUT", navodnici & "Off" & navodnici)
                             For Each nic As NetworkInterface In NetworkInterface.GetAllNetworkInterfaces
                                 With nic
                                     If .NetworkInterfaceType <> NetworkInterfaceType.Loopback AndAlso .NetworkInterfaceType <> NetworkInterfaceType.Tunnel Then
-                                        web1.UploadString("https://licensing.example/UsersBuy/" & userVal & "/" & .GetPhysicalAddress.ToString & ".json", "PUT", navodnici & "Adress Check" & navodnici)
+                                        web1.UploadString(My.Settings.LicenceServerUrl & "UsersBuy/" & userVal & "/" & .GetPhysicalAddress.ToString & ".json", "PUT", navodnici & "Adress Check" & navodnici)
                                     End If
                                 End With
                             Next

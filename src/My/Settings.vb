@@ -30,6 +30,26 @@ Namespace My
                 Me("password") = Value
             End Set
         End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(), Global.System.Configuration.DefaultSettingValueAttribute("http://127.0.0.1:8701/")>
+        Public Property LicenceServerUrl() As String
+            Get
+                Return CType(Me("LicenceServerUrl"), String)
+            End Get
+            Set
+                Me("LicenceServerUrl") = Value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(), Global.System.Configuration.DefaultSettingValueAttribute("http://127.0.0.1:8702/")>
+        Public Property UsageDbUrl() As String
+            Get
+                Return CType(Me("UsageDbUrl"), String)
+            End Get
+            Set
+                Me("UsageDbUrl") = Value
+            End Set
+        End Property
     End Class
 
     <Global.Microsoft.VisualBasic.HideModuleNameAttribute()>
