@@ -1,0 +1,42 @@
+Namespace JALSAVEL
+    <TestFixture, Apartment(Threading.ApartmentState.STA)>
+    Public Class StoresTests
+        <Test>
+        Public Sub LicenceGateRefusesAndCloses()
+            Dim t = Servers.DismissMessageBoxes()
+            Dim login As New Login_Form()
+            Dim closed As Boolean = False
+            AddHandler login.FormClosed, Sub() closed = True
+            login.Show()
+            For k = 1 To 20
+                Application.DoEvents()
+            Next
+            t.Stop()
+            Assert.IsTrue(closed Or Not login.Visible)
+            Assert.IsTrue(Servers.Messages.Any(Function(m) m.Contains("Incorrect Global Pass; Contact SUPPORT.")))
+        End Sub
+
+        <Test>
+        Public Sub MacroWindowMarksStatusOnThenOff()
+            Dim f As New Form1()
+            f.Show()
+            Assert.AreEqual("""Onn""", Servers.Read("Users/" & Environment.UserName & "/Status.json"))
+            Dim exitButton As PictureBox = f.Controls.Find("PictureBox2", True)(0)
+            exitButton.GetType().GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(exitButton, {EventArgs.Empty})
+            Assert.IsTrue(f.IsDisposed)
+            Assert.AreEqual("""Off""", Servers.Read("Users/" & Environment.UserName & "/Status.json"))
+        End Sub
+
+        <Test>
+        Public Sub InkrementacijaCountsUpBothCountersByOne()
+            Using f As New Form1()
+                f.inkrementacija("7_Make_parts")
+                f.inkrementacija("1_Colors")
+            End Using
+            StringAssert.Contains("""7_Make_parts"":""2""", Servers.Read("Users/" & Environment.UserName & "/Usage.json"))
+            StringAssert.Contains("""1_Colors"":""1""", Servers.Read("Users/" & Environment.UserName & "/Usage.json"))
+            StringAssert.Contains("""7_Make_parts"":""6""", Servers.Read("Main_Info/Usage.json"))
+            StringAssert.Contains("""1_Colors"":""3""", Servers.Read("Main_Info/Usage.json"))
+        End Sub
+    End Class
+End Namespace
