@@ -1082,8 +1082,9 @@ Public Class Form1
     End Sub
 
     Private Sub PictureBox4_Click(sender As Object, e As EventArgs) Handles PictureBox4.Click
-        ' Opens the purchase page in the default browser.
-        Process.Start("https://macro-shop.example/?p=1274&preview=true")
+        ' Opens the purchase page in the default browser; Mono on Linux opens no URL itself, xdg-open does.
+        Dim page = "https://macro-shop.example/?p=1274&preview=true"
+        If Environment.OSVersion.Platform = PlatformID.Unix Then Process.Start("xdg-open", page) Else Process.Start(page)
     End Sub
     ''' <summary>
     ''' Copies the chosen part type into the part-name field. The empty last entry matches no

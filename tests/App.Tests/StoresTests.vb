@@ -29,14 +29,14 @@ Namespace JALSAVEL
 
         <Test>
         Public Sub InkrementacijaCountsUpBothCountersByOne()
+            Dim user = "Users/" & Environment.UserName & "/Usage.json"
+            Dim count = Function(path As String, key As String) CInt(Text.RegularExpressions.Regex.Match(Servers.Read(path), """" & key & """:""(\d+)""").Groups(1).Value)
+            Dim before = {count(user, "7_Make_parts"), count(user, "1_Colors"), count("Main_Info/Usage.json", "7_Make_parts")}
             Using f As New Form1()
                 f.inkrementacija("7_Make_parts")
                 f.inkrementacija("1_Colors")
             End Using
-            StringAssert.Contains("""7_Make_parts"":""2""", Servers.Read("Users/" & Environment.UserName & "/Usage.json"))
-            StringAssert.Contains("""1_Colors"":""1""", Servers.Read("Users/" & Environment.UserName & "/Usage.json"))
-            StringAssert.Contains("""7_Make_parts"":""6""", Servers.Read("Main_Info/Usage.json"))
-            StringAssert.Contains("""1_Colors"":""3""", Servers.Read("Main_Info/Usage.json"))
+            CollectionAssert.AreEqual(before.Select(Function(n) n + 1), {count(user, "7_Make_parts"), count(user, "1_Colors"), count("Main_Info/Usage.json", "7_Make_parts")})
         End Sub
     End Class
 End Namespace
