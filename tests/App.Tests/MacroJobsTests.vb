@@ -163,6 +163,26 @@ Namespace JALSAVEL
         End Sub
 
         <Test>
+        Public Sub DrawingNumberCheckLogsEachFormatErrorInRedAsItIsTyped()
+            Dim box = Ctl(Of TextBox)("TextBox45")
+            Dim typed = Function(number As String)
+                            Dim before = Logged().Count
+                            box.Text = ""
+                            For k = 1 To number.Length
+                                box.Text = number.Substring(0, k)
+                            Next
+                            Return Ctl(Of ListView)("ListView1").Items.Cast(Of ListViewItem).Skip(before).ToList()
+                        End Function
+            CollectionAssert.IsEmpty(typed(DrawingNo))
+            Dim errors = typed("AB+C56X12345")
+            Dim first = "DRAWING NO FORMAT ERROR! FIRST TWO CHARACTERS MUST BE NUMBERS"
+            CollectionAssert.AreEqual({first, first, "DRAWING NO FORMAT ERROR! THIRD CHARACTER MUST BE '-' ",
+                "DRAWING NO FORMAT ERROR! TWO CHARACTERS AFTER '-' MUST BE NUMBERS", "DRAWING NO FORMAT ERROR! MUST BE LETTER",
+                "DRAWING NO FORMAT ERROR! MUST BE NUMBER"}, errors.Select(Function(i) i.Text))
+            Assert.IsTrue(errors.All(Function(i) i.ForeColor = Drawing.Color.Red))
+        End Sub
+
+        <Test>
         Public Sub OptionPairsExcludeEachOtherAndPartTypeFillsTheName()
             For Each pair In {({"CheckBox89", "CheckBox90"}), ({"CheckBox92", "CheckBox91"}), ({"CheckBox94", "CheckBox93"})}
                 Dim a = Ctl(Of CheckBox)(pair(0)), b = Ctl(Of CheckBox)(pair(1))
