@@ -834,11 +834,11 @@ Public Class Form1
             TextBox41.Text = mySelection.item(1).value.name.Substring(0, 2)
             ListView46.Items.Clear()
             Dim DirPath1 = hostApp.activedocument.path
-            ' Lists the three-character position (characters 3 to 5) of each file in the folder
-            ' that has the same two-character prefix. These are plain string comparisons; for
-            ' three digits they keep positions from 200 to 399.
-            For Each fileIntfol As String In Directory.GetFiles(DirPath1)
-                Dim fileName As String = fileIntfol.Substring(fileIntfol.LastIndexOf("\") + 1)
+            ' Lists, in name order, the three-character position (characters 3 to 5) of each file
+            ' in the folder that has the same two-character prefix. These are plain string
+            ' comparisons; for three digits they keep positions from 200 to 399.
+            For Each fileIntfol As String In Directory.GetFiles(DirPath1).OrderBy(Function(entry) entry)
+                Dim fileName As String = Path.GetFileName(fileIntfol)
                 If TextBox41.Text = fileName.Substring(0, 2) And fileName.Substring(3, 3) > "199" And fileName.Substring(3, 3) < "400" Then
                     ListView46.Items.Add(fileName.Substring(3, 3))
                 End If

@@ -1,5 +1,6 @@
 Namespace My
-    ' The program's settings: the remembered login and the addresses of the servers it talks to.
+    ' The program's settings: the remembered login (user-scoped) and the addresses of the servers it
+    ' talks to (application-scoped, so saving the login leaves them alone).
     Partial Friend NotInheritable Class MySettings
         Inherits Global.System.Configuration.ApplicationSettingsBase
 
@@ -31,24 +32,18 @@ Namespace My
             End Set
         End Property
 
-        <Global.System.Configuration.UserScopedSettingAttribute(), Global.System.Configuration.DefaultSettingValueAttribute("http://127.0.0.1:8701/")>
-        Public Property LicenceServerUrl() As String
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(), Global.System.Configuration.DefaultSettingValueAttribute("http://127.0.0.1:8701/")>
+        Public ReadOnly Property LicenceServerUrl() As String
             Get
                 Return CType(Me("LicenceServerUrl"), String)
             End Get
-            Set
-                Me("LicenceServerUrl") = Value
-            End Set
         End Property
 
-        <Global.System.Configuration.UserScopedSettingAttribute(), Global.System.Configuration.DefaultSettingValueAttribute("http://127.0.0.1:8702/")>
-        Public Property UsageDbUrl() As String
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(), Global.System.Configuration.DefaultSettingValueAttribute("http://127.0.0.1:8702/")>
+        Public ReadOnly Property UsageDbUrl() As String
             Get
                 Return CType(Me("UsageDbUrl"), String)
             End Get
-            Set
-                Me("UsageDbUrl") = Value
-            End Set
         End Property
     End Class
 

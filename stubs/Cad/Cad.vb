@@ -19,7 +19,8 @@ Namespace INFITF
         Public Property Parent As Object
         Public ReadOnly Property Publications As New Publications
         Public Function CreateReferenceFromName(refName As String) As Reference
-            Return New Reference With {.Name = refName, .DisplayName = refName}
+            ' Named like the geometry references the session holds; the display name is the path given.
+            Return New Reference With {.Name = "CATIAReference", .DisplayName = refName}
         End Function
     End Class
 

@@ -85,6 +85,12 @@ Namespace JALSAVEL
             Assert.AreEqual(DrawingNo, Ctl(Of TextBox)("TextBox45").Text)
             Assert.AreEqual("200", Ctl(Of TextBox)("TextBox42").Text)
             Assert.AreEqual("Product dodat ...", LastLine().Text)
+            ' The next free position follows the highest earlier part with the same prefix, in name order.
+            For Each pos In {"210", "302", "214", "202"}
+                IO.File.WriteAllText(IO.Path.Combine(folder, If(pos = "302", "52_", "51_") & pos & "_05__OLD.CATPart"), "")
+            Next
+            Click("PictureBox110")
+            Assert.AreEqual("215", Ctl(Of TextBox)("TextBox42").Text)
         End Sub
 
         <Test>
@@ -115,6 +121,8 @@ Namespace JALSAVEL
             Next
             Assert.AreEqual(2, INFITF.Application.Session.Log.Where(Function(l) l = "NewFrom 00_000_____STARTPART_VW_R26___________11-72D123456.CATPart").Count())
             Assert.AreEqual(before + 1, MadeParts())
+            Click("PictureBox110")
+            Assert.AreEqual("204", Ctl(Of TextBox)("TextBox42").Text)
         End Sub
 
         <Test>
@@ -129,8 +137,8 @@ Namespace JALSAVEL
             Click("PictureBox111")
             Dim log = INFITF.Application.Session.Log
             Assert.AreEqual(2, log.Where(Function(l) l.StartsWith("NTool P__TOOLING_PRESS_2 STD_VW ")).Count())
-            Assert.AreEqual("Publish Matrize", log.First(Function(l) l.StartsWith("Publish Matrize")))
-            Assert.IsFalse(log.Contains("Publish Stempel"))
+            CollectionAssert.AreEqual({"Publish Matrize"}, log.Where(Function(l) l.StartsWith("Publish")))
+            Assert.IsFalse(Ctl(Of ListView)("ListView1").Items.Cast(Of ListViewItem).Any(Function(i) i.ForeColor = Drawing.Color.DarkOrange))
             Dim made = target.Products.List
             CollectionAssert.AreEqual({Expected("200", "DRUCKPLATTE"), Expected("201", "DRUCKPLATTE")}, made.Select(Function(p) p.PartNumber))
             For Each pair In {({"Stempel", made(0).PartNumber}), ({"Matrize", made(1).PartNumber})}

@@ -28,6 +28,27 @@ Namespace JALSAVEL
         End Sub
 
         <Test>
+        Public Sub SignInSavesTheLoginButKeepsTheServerAddresses()
+            Dim store As String = Servers.AppSettings.UsageDbUrl
+            Dim t = Servers.DismissMessageBoxes()
+            Using login As New Login_Form()
+                login.Controls.Find("TextBox1", True)(0).Text = "nobody"
+                Dim signIn As PictureBox = login.Controls.Find("PictureBox1", True)(0)
+                signIn.GetType().GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(signIn, {EventArgs.Empty})
+            End Using
+            t.Stop()
+            Assert.IsTrue(Servers.Messages.Any(Function(m) m.Contains("No user with this name")))
+            ' Read the settings back as saved, as the next start does.
+            Servers.AppSettings.Reload()
+            Dim status = "Users/" & Environment.UserName & "/Status.json"
+            Call New Net.WebClient().UploadString(store & status, "PUT", """Off""")
+            Using f As New Form1()
+                f.Show()
+                Assert.AreEqual("""Onn""", Servers.Read(status))
+            End Using
+        End Sub
+
+        <Test>
         Public Sub InkrementacijaCountsUpBothCountersByOne()
             Dim user = "Users/" & Environment.UserName & "/Usage.json"
             Dim count = Function(path As String, key As String) CInt(Text.RegularExpressions.Regex.Match(Servers.Read(path), """" & key & """:""(\d+)""").Groups(1).Value)
