@@ -340,7 +340,7 @@ Public Class Form1
         Dim HostApp
         Dim MySessionMgr As INFITF.SettingControllers
         Dim MySettingCtrl As INFITF.SettingController
-        Dim PasteMode
+        Dim PasteMode = 1
         Dim Value As Long
         Dim NewValue
 
@@ -526,8 +526,7 @@ Public Class Form1
 
 
                 ' Plain save: the product's part number is set to the built prefix, the file is
-                ' saved in the TextBox40 folder under the document's current name, and the
-                ' document is closed.
+                ' saved in the TextBox40 folder as prefix.CATPart, and the document is closed.
                 If CheckBox90.Checked = True Then
 
                     Dim activeDoc
@@ -539,7 +538,7 @@ Public Class Form1
                     partite = activeDoc.GetItem(partName)
                     partite.PartNumber = prefix
 
-                    activeDoc.SaveAs(TextBox40.Text & "\" & activeDoc.name)
+                    activeDoc.SaveAs(TextBox40.Text & "\" & prefix & ".CATPart")
 
                     activeDoc.Close()
 
@@ -587,12 +586,12 @@ Public Class Form1
 
                     ' The service is given the folder only; the paths collected below assume it
                     ' saves the file as prefix.CATPart in that folder.
-                    ExtServices.SaveNToolDocument(PartDocument, TextBox40.Text, "P__TOOLING_PRESS_2", "STD_VW", ParameterSet, ParamValuesSet)
-                    If Err.Number <> 0 Then
-                        MsgBox(CStr(Err.Number) & "::" & Err.Description)
-                    Else
+                    Try
+                        ExtServices.SaveNToolDocument(PartDocument, TextBox40.Text, "P__TOOLING_PRESS_2", "STD_VW", ParameterSet, ParamValuesSet)
                         Status_ispis("Part crated: " & prefix, Color.DarkGreen)
-                    End If
+                    Catch
+                        MsgBox(CStr(Err.Number) & "::" & Err.Description)
+                    End Try
 
                     PartDocument.close()
 
@@ -823,6 +822,7 @@ Public Class Form1
         ' Waits for the user to pick a product; the name of the first selected item is shown in
         ' TextBox39.
         selectedElement = mySelection.SelectElement3(filterOnPart, "Select product", False, CatMultiSelectionMode.catMultiSelTriggWhenUserValidatesSelection, False)
+        If mySelection.Count = 0 Then Exit Sub
         TextBox39.Text = mySelection.item(1).value.name
 
         ' Only names longer than 50 characters are parsed. Shorter names leave the prefix, drawing
@@ -839,7 +839,7 @@ Public Class Form1
             ' comparisons; for three digits they keep positions from 200 to 399.
             For Each fileIntfol As String In Directory.GetFiles(DirPath1).OrderBy(Function(entry) entry)
                 Dim fileName As String = Path.GetFileName(fileIntfol)
-                If TextBox41.Text = fileName.Substring(0, 2) And fileName.Substring(3, 3) > "199" And fileName.Substring(3, 3) < "400" Then
+                If fileName.Length > 5 AndAlso TextBox41.Text = fileName.Substring(0, 2) AndAlso fileName.Substring(3, 3) > "199" AndAlso fileName.Substring(3, 3) < "400" Then
                     ListView46.Items.Add(fileName.Substring(3, 3))
                 End If
 
@@ -913,6 +913,7 @@ Public Class Form1
 
         ' The user's selection ends when they validate it; then every selected body is checked.
         selectedElement = mySelection.SelectElement3(filterOnBody, "Select Body(s)", False, CatMultiSelectionMode.catMultiSelTriggWhenUserValidatesSelection, False)
+        If mySelection.Count = 0 Then Exit Sub
         For i = 1 To mySelection.Count
             ' Bodies with no shapes are logged in red and left out of ListView35 and MyBodyArray.
             If mySelection.Item(i).Value.Shapes.Count <> 0 Then

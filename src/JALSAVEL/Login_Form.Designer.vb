@@ -63,6 +63,7 @@ Partial Class Login_Form
         Me.TextBox2.Font = New System.Drawing.Font("Copperplate Gothic Bold", 6.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.TextBox2.Location = New System.Drawing.Point(313, 175)
         Me.TextBox2.Name = "TextBox2"
+        Me.TextBox2.PasswordChar = Global.Microsoft.VisualBasic.ChrW(42)
         Me.TextBox2.Size = New System.Drawing.Size(183, 11)
         Me.TextBox2.TabIndex = 1
         Me.TextBox2.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
@@ -211,6 +212,7 @@ Partial Class Login_Form
         Me.TextBox5.Font = New System.Drawing.Font("Copperplate Gothic Bold", 6.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.TextBox5.Location = New System.Drawing.Point(70, 134)
         Me.TextBox5.Name = "TextBox5"
+        Me.TextBox5.PasswordChar = Global.Microsoft.VisualBasic.ChrW(42)
         Me.TextBox5.Size = New System.Drawing.Size(156, 11)
         Me.TextBox5.TabIndex = 274
         Me.TextBox5.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
@@ -222,6 +224,7 @@ Partial Class Login_Form
         Me.TextBox6.Font = New System.Drawing.Font("Copperplate Gothic Bold", 6.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.TextBox6.Location = New System.Drawing.Point(70, 168)
         Me.TextBox6.Name = "TextBox6"
+        Me.TextBox6.PasswordChar = Global.Microsoft.VisualBasic.ChrW(42)
         Me.TextBox6.Size = New System.Drawing.Size(156, 11)
         Me.TextBox6.TabIndex = 275
         Me.TextBox6.TextAlign = System.Windows.Forms.HorizontalAlignment.Center

@@ -66,7 +66,8 @@ namespace JALSAVEL
                     v.IsActiveUser = true;
                     v.LastActivitiDate = DateTime.Now;
                     v.PhoneNumber = PhoneNumber;
-                    v.UserPassword = Password;
+                    using (var kdf = new System.Security.Cryptography.Rfc2898DeriveBytes(Password, 16, 100000, System.Security.Cryptography.HashAlgorithmName.SHA256))
+                        v.UserPassword = Convert.ToBase64String(kdf.Salt) + ":" + Convert.ToBase64String(kdf.GetBytes(32));
                     v.TokenData = S;
                     v.birthday = BRT;
                     db.JALSAVEL_Users.Add(v);
@@ -93,8 +94,10 @@ namespace JALSAVEL
                 return new RespData() { IsDone = false, Message = "Дата доставки не может быть меньше текущей даты" };
             using (BANURNS.BANURNSEntities db = new BANURNS.BANURNSEntities())
             {
+                if (db.JALSAVEL_Users.Where(x => x.PhoneNumber == PhoneNumber && x.TokenData != TokenData).Count() > 0)
+                    return new RespData() { IsDone = false, Message = "Пользователь не авторизован" };
 
-                var dw = (short)DateTime.Now.DayOfWeek;
+                var dw = (short)DT.DayOfWeek;
                 var wh = db.JALSAVEL_WorkingHours.Where(x => x.IsWork == true && x.DayNumber == dw).ToList();
                 if (wh.Count == 0)
                     return new RespData() { IsDone = false, Message = "К сожалению мы не можем принять заявку, обратитесь позднее." };

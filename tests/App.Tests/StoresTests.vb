@@ -33,6 +33,9 @@ Namespace JALSAVEL
             Dim t = Servers.DismissMessageBoxes()
             Using login As New Login_Form()
                 login.Controls.Find("TextBox1", True)(0).Text = "nobody"
+                For Each box In {"TextBox2", "TextBox5", "TextBox6"}
+                    Assert.AreEqual("*"c, CType(login.Controls.Find(box, True)(0), TextBox).PasswordChar)
+                Next
                 Dim signIn As PictureBox = login.Controls.Find("PictureBox1", True)(0)
                 signIn.GetType().GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(signIn, {EventArgs.Empty})
             End Using

@@ -11,6 +11,7 @@ namespace JALSAVEL.Tests
     {
         const string Flavor = "0000000a-0000-0000-0000-000000000000";
         static readonly string Phone = "+7" + DateTime.Now.Ticks % 10000000000;
+        static readonly string Guest = "+7" + (DateTime.Now.Ticks % 10000000000 + 2);
 
         [OneTimeSetUp]
         public void Seed()
@@ -18,12 +19,14 @@ namespace JALSAVEL.Tests
             Site.Sql("DELETE FROM JALSAVEL_WorkingHours; DELETE FROM JALSAVEL_MinForDeliv; DELETE FROM JALSAVEL_Flavors WHERE ID = @p0", Flavor);
             Site.Sql("INSERT INTO JALSAVEL_Flavors VALUES (@p0, 0, 0, NULL, 100, NULL, 'Pistachio', NULL, 1000)", Flavor);
             Site.Sql("INSERT INTO JALSAVEL_MinForDeliv VALUES (UUID(), 150)");
-            Site.Sql("INSERT INTO JALSAVEL_WorkingHours VALUES (UUID(), @p0, 1, 9, 0, 18, 0)", (short)DateTime.Now.DayOfWeek);
+            Site.Sql("INSERT INTO JALSAVEL_WorkingHours VALUES (UUID(), @p0, 1, 9, 0, 18, 0)", (short)DateTime.Today.AddDays(2).DayOfWeek);
         }
 
-        static object Order(DateTime when, params object[] data) => new
+        static object Order(DateTime when, params object[] data) => OrderAs(Guest, "", when, data);
+
+        static object OrderAs(string phone, string token, DateTime when, params object[] data) => new
         {
-            PhoneNumber = Phone, Adress = "Main 1", Note = "", Citi = "Almaty", TokenData = "", ClientName = "Ana",
+            PhoneNumber = phone, Adress = "Main 1", Note = "", Citi = "Almaty", TokenData = token, ClientName = "Ana",
             DelivDate = when.ToString("yyyy-MM-ddTHH:mm:ss"), Data = data
         };
 
@@ -42,6 +45,7 @@ namespace JALSAVEL.Tests
             Assert.IsFalse((bool)Site.Call("GetUserInfo", new { PhoneNumber = Phone })["IsDone"]);
             var made = Site.Call("CreateUser", new { PhoneNumber = Phone, Password = "secret1", Email = Phone + "@example.org", birthday = "1990-05-01" });
             Assert.IsTrue((bool)made["IsDone"]);
+            Assert.AreNotEqual("secret1", Site.Sql("SELECT UserPassword FROM JALSAVEL_Users WHERE PhoneNumber = @p0", Phone));
             Assert.IsTrue((bool)Site.Call("GetUserInfo", new { PhoneNumber = Phone })["IsDone"]);
             var phone = Site.Call("GetphoneNumber", new { Token = (string)made["Message"] });
             Assert.AreEqual(Phone.Substring(2), phone["Message"]);
@@ -71,7 +75,10 @@ namespace JALSAVEL.Tests
             using (var client = new TcpClient("127.0.0.1", 8711))
             {
                 var when = DateTime.Today.AddDays(2).AddHours(12);
-                var r = Site.Call("CreateRequest", Order(when, Item(Flavor, 2), Item(Flavor, 0), Item(Guid.NewGuid().ToString(), 5)));
+                var user = "+7" + (DateTime.Now.Ticks % 10000000000 + 3);
+                var token = (string)Site.Call("CreateUser", new { PhoneNumber = user, Password = "secret1", Email = user + "@example.org", birthday = "1990-05-01" })["Message"];
+                Assert.AreEqual("Пользователь не авторизован", Refusal(OrderAs(user, "none", when, Item(Flavor, 2))));
+                var r = Site.Call("CreateRequest", OrderAs(user, token, when, Item(Flavor, 2), Item(Flavor, 0), Item(Guid.NewGuid().ToString(), 5)));
                 Assert.AreEqual("ok", r["Message"]);
                 client.ReceiveTimeout = 5000;
                 var message = new StreamReader(client.GetStream()).ReadLine();
