@@ -32,7 +32,7 @@ namespace JALSAVEL
                         in_line = (int)count + 1;
                     }
 
-                    int ximchik = 0;
+                    int itemIndex = 0;
                     int lenght = 4;
 
 
@@ -41,33 +41,33 @@ namespace JALSAVEL
                         Items = page;
                         Items = Items.Replace("{active}", active);
                         active = "";
-                        if (ximchik + 4 > listEFM.Count)
+                        if (itemIndex + 4 > listEFM.Count)
                         {
-                            lenght = listEFM.Count - ximchik;
+                            lenght = listEFM.Count - itemIndex;
                         }
 
                         for (int j = 0; j < lenght; j++)
                         {
 
                             ProductItem += pageProdT;
-                            ProductItem = ProductItem.Replace("{DetailsLink}", "details.php?P=" + listEFM[ximchik].ID);
-                            ProductItem = ProductItem.Replace("{ImageLink}", "http://images.example/img/" + listEFM[ximchik].ImageFileName);
-                            ProductItem = ProductItem.Replace("{Prise}", listEFM[ximchik].Prise.ToString());
-                            ProductItem = ProductItem.Replace("{oldPrise}", listEFM[ximchik].OldPrise.ToString());
-                            ProductItem = ProductItem.Replace("{ID}", listEFM[ximchik].ID.ToString());
-                            ProductItem = ProductItem.Replace("{Name}", listEFM[ximchik].FlavorName);
-                            if (listEFM[ximchik].Size != null)
+                            ProductItem = ProductItem.Replace("{DetailsLink}", "details.php?P=" + listEFM[itemIndex].ID);
+                            ProductItem = ProductItem.Replace("{ImageLink}", "http://images.example/img/" + listEFM[itemIndex].ImageFileName);
+                            ProductItem = ProductItem.Replace("{Prise}", listEFM[itemIndex].Prise.ToString());
+                            ProductItem = ProductItem.Replace("{oldPrise}", listEFM[itemIndex].OldPrise.ToString());
+                            ProductItem = ProductItem.Replace("{ID}", listEFM[itemIndex].ID.ToString());
+                            ProductItem = ProductItem.Replace("{Name}", listEFM[itemIndex].FlavorName);
+                            if (listEFM[itemIndex].Size != null)
                             {
                                 ProductItem = ProductItem.Replace("{Size}",
                                     " <p class=\"btn-details\">  <i class=\"fa fa-list\"></i><a  class=\"hidden-sm\">Ведерко:" +
-                                    (listEFM[ximchik].Size / 1000).ToString() + "л </a> </p>  ");
+                                    (listEFM[itemIndex].Size / 1000).ToString() + "л </a> </p>  ");
                             }
                             else
                             {
                                 ProductItem = ProductItem.Replace("{Size}", "");
                             }
 
-                            ximchik++;
+                            itemIndex++;
                         }
                         Items = Items.Replace("{Items}", ProductItem);
                         ProductItem = "";
@@ -84,17 +84,16 @@ namespace JALSAVEL
                 {
                     string page = System.IO.File.ReadAllText(context.Server.MapPath("") + "\\htmlTemplates\\DetailsInfo.html");
                     Guid ProductID = Guid.Parse(context.Request["D"]);
-                    var JALSAVEL_FlroaResult = Source.JALSAVEL_Flavors.ToList();
-                    var listEFM = Source.JALSAVEL_Flavors.Include("JALSAVEL_Сomposition").Where(x => x.ID == ProductID).ToList();
+                    var listEFM = Source.JALSAVEL_Flavors.Include("JALSAVEL_Composition").Where(x => x.ID == ProductID).ToList();
                     if (listEFM.Count == 0) return;
-                    string themetrica = "";
-                    if (listEFM[0].JALSAVEL_Сomposition.Count > 0)
+                    string composition = "";
+                    if (listEFM[0].JALSAVEL_Composition.Count > 0)
                     {
-                        themetrica = listEFM[0].JALSAVEL_Сomposition.First().Value;              
+                        composition = listEFM[0].JALSAVEL_Composition.First().Value;              
                     }
 
 
-                    page = page.Replace("{Compos}", themetrica);
+                    page = page.Replace("{Compos}", composition);
                     page = page.Replace("{ImageLink}", "http://images.example/img/" + listEFM[0].ImageFileName);
                     page = page.Replace("{Desc}", listEFM[0].Description);
                     page = page.Replace("{OldPrise}", listEFM[0].OldPrise.ToString());
@@ -139,7 +138,7 @@ namespace JALSAVEL
                         in_line = (int)count + 1;
                     }
 
-                    int ximchik = 0;
+                    int itemIndex = 0;
                     int lenght = 4;
 
 
@@ -148,31 +147,31 @@ namespace JALSAVEL
                         Items = page;
                         Items = Items.Replace("{active}", active);
                         active = "";
-                        if (ximchik + 4 > listEFM_SProd.Count)
+                        if (itemIndex + 4 > listEFM_SProd.Count)
                         {
-                            lenght = listEFM_SProd.Count - ximchik;
+                            lenght = listEFM_SProd.Count - itemIndex;
                         }
 
                         for (int j = 0; j < lenght; j++) {
 
                             ProductItem += pageProdT;
-                            ProductItem = ProductItem.Replace("{DetailsLink}", "details.php?P=" + Flavors[ximchik].ID);
-                            ProductItem = ProductItem.Replace("{ImageLink}", "http://images.example/img/" + Flavors[ximchik].ImageFileName);
-                            ProductItem = ProductItem.Replace("{Prise}", Flavors[ximchik].Prise.ToString());
-                            ProductItem = ProductItem.Replace("{oldPrise}", Flavors[ximchik].OldPrise.ToString());
-                            ProductItem = ProductItem.Replace("{ID}", Flavors[ximchik].ID.ToString());
-                            ProductItem = ProductItem.Replace("{Name}", Flavors[ximchik].FlavorName);
-                            if (Flavors[ximchik].Size != null)
+                            ProductItem = ProductItem.Replace("{DetailsLink}", "details.php?P=" + Flavors[itemIndex].ID);
+                            ProductItem = ProductItem.Replace("{ImageLink}", "http://images.example/img/" + Flavors[itemIndex].ImageFileName);
+                            ProductItem = ProductItem.Replace("{Prise}", Flavors[itemIndex].Prise.ToString());
+                            ProductItem = ProductItem.Replace("{oldPrise}", Flavors[itemIndex].OldPrise.ToString());
+                            ProductItem = ProductItem.Replace("{ID}", Flavors[itemIndex].ID.ToString());
+                            ProductItem = ProductItem.Replace("{Name}", Flavors[itemIndex].FlavorName);
+                            if (Flavors[itemIndex].Size != null)
                             {
                                 ProductItem = ProductItem.Replace("{Size}",
-                                    "<p class=\"btn-details\">  <i class=\"fa fa-list\"></i><a  class=\"hidden-sm\">Ведерко: " + (Flavors[ximchik].Size / 1000).ToString() + "л </a> </p>  ");
+                                    "<p class=\"btn-details\">  <i class=\"fa fa-list\"></i><a  class=\"hidden-sm\">Ведерко: " + (Flavors[itemIndex].Size / 1000).ToString() + "л </a> </p>  ");
                             }
                             else
                             {
                                 ProductItem = ProductItem.Replace("{Size}","");
                             } 
                             
-                            ximchik++;
+                            itemIndex++;
 
                         }
                         Items = Items.Replace("{Items}", ProductItem);

@@ -11,7 +11,7 @@ namespace NORDEVIK
         public NORDEVIKEntities() : base("name=NORDEVIKEntities") { }
         protected override void OnModelCreating(DbModelBuilder modelBuilder)
         {
-            modelBuilder.Entity<JALSAVEL_Flavors>().HasMany(f => f.JALSAVEL_Сomposition).WithRequired().HasForeignKey(c => c.refFlavor);
+            modelBuilder.Entity<JALSAVEL_Flavors>().HasMany(f => f.JALSAVEL_Composition).WithRequired().HasForeignKey(c => c.refFlavor);
         }
         public DbSet<JALSAVEL_Flavors> JALSAVEL_Flavors { get; set; }
         public DbSet<JALSAVEL_SomeProduscts> JALSAVEL_SomeProduscts { get; set; }
@@ -29,11 +29,11 @@ namespace NORDEVIK
         public string FlavorName { get; set; }
         public string Description { get; set; }
         public double? Size { get; set; }
-        public virtual ICollection<JALSAVEL_Сomposition> JALSAVEL_Сomposition { get; set; }
+        public virtual ICollection<JALSAVEL_Composition> JALSAVEL_Composition { get; set; }
     }
 
     [Table("JALSAVEL_Composition")]
-    public class JALSAVEL_Сomposition
+    public class JALSAVEL_Composition
     {
         public Guid ID { get; set; }
         public Guid refFlavor { get; set; }
