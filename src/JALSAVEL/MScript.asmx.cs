@@ -87,40 +87,39 @@ namespace JALSAVEL
         public RespData CreateRequest(string PhoneNumber, string Adress, string Note, string Citi, string TokenData, DateTime DelivDate, string ClientName, DelivRqData[] Data)
         {
 
-            DateTime DT = DelivDate;
             if (Data.Length == 0)
                 return new RespData() { IsDone = false, Message = "Укажите наименование" };
-            if (DT < DateTime.Now)
+            if (DelivDate < DateTime.Now)
                 return new RespData() { IsDone = false, Message = "Дата доставки не может быть меньше текущей даты" };
             using (BANURNS.BANURNSEntities db = new BANURNS.BANURNSEntities())
             {
                 if (db.JALSAVEL_Users.Where(x => x.PhoneNumber == PhoneNumber && x.TokenData != TokenData).Count() > 0)
                     return new RespData() { IsDone = false, Message = "Пользователь не авторизован" };
 
-                var dw = (short)DT.DayOfWeek;
+                var dw = (short)DelivDate.DayOfWeek;
                 var wh = db.JALSAVEL_WorkingHours.Where(x => x.IsWork == true && x.DayNumber == dw).ToList();
                 if (wh.Count == 0)
                     return new RespData() { IsDone = false, Message = "К сожалению мы не можем принять заявку, обратитесь позднее." };
-                TimeSpan tm = new TimeSpan(DT.Hour, DT.Minute, 0);
-                TimeSpan tmx = new TimeSpan((int)wh[0].StartHour, (int)wh[0].StartMinutes, 0);
+                TimeSpan tm = new TimeSpan(DelivDate.Hour, DelivDate.Minute, 0);
+                TimeSpan tmx = new TimeSpan(wh[0].StartHour, wh[0].StartMinutes, 0);
                 if (tm < tmx)
                     return new RespData() { IsDone = false, Message = "Время доставки с " + wh[0].StartHour + ":" + wh[0].StartMinutes + " по " + wh[0].EndHour + ":" + wh[0].EndMinutes };
-                tmx = new TimeSpan((int)wh[0].EndHour, (int)wh[0].EndMinutes, 0);
+                tmx = new TimeSpan(wh[0].EndHour, wh[0].EndMinutes, 0);
                 if (tm > tmx)
                     return new RespData() { IsDone = false, Message = "Время доставки с " + wh[0].StartHour + ":" + wh[0].StartMinutes + " по " + wh[0].EndHour + ":" + wh[0].EndMinutes };
 
-                double NMB = 0;
+                double sum = 0;
                 var MFD = db.JALSAVEL_MinForDeliv.ToList();
                 var fl = db.JALSAVEL_Flavors.ToList();
 
                 var RQID = System.Guid.NewGuid();
-                bool RQIS = false;
+                bool hasItems = false;
                 var rq = new BANURNS.JALSAVEL_Requests();
                 rq.Adress = Adress;
                 rq.Citi = Citi;
                 rq.CreateDate = DateTime.Now;
                 rq.CreateUserName = PhoneNumber;
-                rq.DeliveryDate = DT;
+                rq.DeliveryDate = DelivDate;
                 rq.Driver = "";
                 rq.FIO = ClientName;
                 rq.ID = RQID;
@@ -128,41 +127,41 @@ namespace JALSAVEL
                 rq.PhoneNumber = PhoneNumber;
                 rq.refDriver = null;
                 rq.Status = "comp";
-                BANURNS.JALSAVEL_Flavors z = null;
+                BANURNS.JALSAVEL_Flavors flavor = null;
                 foreach (var i in Data)
                 { 
                     if (i.Count == 0)
                         continue;
                     if (fl.Where(x => x.ID == i.fid).Count() == 0)
                         continue;
-                    z = fl.Where(x => x.ID == i.fid).First();
+                    flavor = fl.Where(x => x.ID == i.fid).First();
                     var cn = new BANURNS.JALSAVEL_RequestContent();
                     cn.Count = i.Count;
-                    cn.FlavorName = z.FlavorName;
+                    cn.FlavorName = flavor.FlavorName;
                     cn.ID = System.Guid.NewGuid();
                     cn.IsBonus = false;
-                    cn.Prise = z.Prise;
-                    NMB += z.Prise * i.Count;
-                    cn.refFlavor = z.ID;
+                    cn.Prise = flavor.Prise;
+                    sum += flavor.Prise * i.Count;
+                    cn.refFlavor = flavor.ID;
                     cn.refRequest = rq.ID;
-                    cn.Tara = z.Size;
+                    cn.Tara = flavor.Size;
                     db.JALSAVEL_RequestContent.Add(cn);
-                    RQIS = true;
+                    hasItems = true;
                 }
-                if (NMB < MFD[0].Count)
+                if (sum < MFD[0].Count)
                 {
                     return new RespData() { IsDone = false, Message = "Минимальная сумма заказа: " + MFD[0].Count + "тг" };
                 }
-                if (!RQIS)
+                if (!hasItems)
                 {
                     return new RespData() { IsDone = false, Message = "Нет данных для заявки, укажите мороженное" };
                 }
                 db.JALSAVEL_Requests.Add(rq);
                 db.SaveChanges();
-                var msg = new SockectMessage() { Client = "*", MessgeType = "NewRequest", Source = "Syte", Value = RQID.ToString()};
+                var msg = new SocketMessage() { Client = "*", MessgeType = "NewRequest", Source = "Syte", Value = RQID.ToString()};
                 var ser = new System.Web.Script.Serialization.JavaScriptSerializer();
-                var pute = ser.Serialize(msg);
-                BANURNS.MService.WSServer.WriteToClients(pute);
+                var json = ser.Serialize(msg);
+                BANURNS.MService.WSServer.WriteToClients(json);
             }
             return new RespData() { IsDone = true, Message = "ok" };
         }
@@ -183,7 +182,7 @@ namespace JALSAVEL
         }
 
     }
-    public class SockectMessage
+    public class SocketMessage
     {
         string messgeType;
         object value;
