@@ -522,7 +522,7 @@ Public Class Form1
                 ' working directory. The new part becomes the active document, and both save
                 ' branches below act on hostApp.ActiveDocument.
                 newPartDoc = documentMgr.NewFrom(Environment.CurrentDirectory + "\" + "START_PARTS" + "\" + "00_000_____STARTPART_VW_R26___________11-72D123456.CATPart")
-                Dim vWindow As INFITF.Window = CType(hostApp.ActiveWindow, INFITF.Window)
+                Dim vWindow As INFITF.Window = hostApp.ActiveWindow
 
 
                 ' Plain save: the product's part number is set to the built prefix, the file is
